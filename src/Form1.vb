@@ -1,5 +1,4 @@
 Imports System.Net
-Imports Interop.Shell32
 ''' <summary>
 ''' Main window. It shows the user, address and OS, and runs netsh, ipconfig and arp to set static
 ''' or DHCP addressing or to enable and disable the "Local Area Connection" and "Wireless Network

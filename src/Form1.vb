@@ -25,10 +25,10 @@ Public Class Form1
     Dim picchosen2 As String = "My.Resources."
 
     ''' <summary>
-    ''' This is the machine-level windir, used to build the full paths to ipconfig and arp under
-    ''' system32.
+    ''' This is windir from the process environment (on Windows the same value as the machine's),
+    ''' used to build the full paths to ipconfig and arp under system32.
     ''' </summary>
-    Dim c As String = System.Environment.GetEnvironmentVariable("windir", EnvironmentVariableTarget.Machine)
+    Dim c As String = System.Environment.GetEnvironmentVariable("windir")
 
     Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         startform.Close()

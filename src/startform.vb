@@ -1,18 +1,17 @@
 ''' <summary>
-''' The start, and My.Application's main form. The user never sees it: it shows the main window
-''' and the trial notice, then stays hidden in the background until Form1 closes it or Thankyou
-''' disposes it.
+''' The start, and My.Application's main form. The user never sees it: the first request to show
+''' it shows the main window and the trial notice instead, and it stays hidden in the background
+''' until Form1 closes it or Thankyou disposes it.
 ''' </summary>
 Public Class startform
     Inherits System.Windows.Forms.Form
 
-    Private Sub startform_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.ShowInTaskbar = False
-        Form1.Show()
-        Thankyou.Show()
-    End Sub
-
-    Private Sub startform_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
-        Me.Hide()
+    Protected Overrides Sub SetVisibleCore(ByVal value As Boolean)
+        If value AndAlso Not IsHandleCreated Then
+            CreateHandle()
+            Form1.Show()
+            Thankyou.Show()
+        End If
+        MyBase.SetVisibleCore(False)
     End Sub
 End Class

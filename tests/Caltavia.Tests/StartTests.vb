@@ -9,30 +9,19 @@ Public Class StartTests
         Dim seen As String = Nothing
         OnUiThread(
             Sub()
-                ' The windows get a second to settle first: a form disposed while Mono still has a
-                ' paint pending for it keeps the message loop from ending.
-                Dim look As New Timer With {.Interval = 1000}
-                AddHandler look.Tick,
-                    Sub()
-                        Dim open As List(Of Form) = Application.OpenForms.Cast(Of Form).ToList()
-                        If Not open.OfType(Of Thankyou).Any() Then Return
-                        look.Stop()
-                        seen = String.Join(", ", open.Select(Function(f) f.GetType().Name & If(f.Visible, " shown", " hidden")).OrderBy(Function(s) s))
-                        Forms.Thankyou.Close()
-                        Forms.Form1.Close()
-                    End Sub
-                ' Mono holds back a timer started before the thread has a message queue, so this
-                ' one starts with the program's message loop.
-                Dim startLooking As EventHandler = Nothing
-                startLooking = Sub()
-                                   RemoveHandler Application.Idle, startLooking
-                                   look.Start()
-                               End Sub
-                AddHandler Application.Idle, startLooking
+                ' The first time the program's message loop is idle, its windows are up: the user sees
+                ' these two, and not startform.
+                Dim look As EventHandler = Nothing
+                look = Sub()
+                           RemoveHandler Application.Idle, look
+                           seen = String.Join(", ", Application.OpenForms.Cast(Of Form).Where(Function(f) f.Visible).Select(Function(f) f.GetType().Name).OrderBy(Function(s) s))
+                           Forms.Thankyou.Close()
+                           Forms.Form1.Close()
+                       End Sub
+                AddHandler Application.Idle, look
                 Global.Caltavia.My.MyProject.Application.Run(New String() {})
-                look.Dispose()
             End Sub)
-        Assert.Equal("Form1 shown, startform hidden, Thankyou shown", seen)
+        Assert.Equal("Form1, Thankyou", seen)
     End Sub
 
     <Fact>

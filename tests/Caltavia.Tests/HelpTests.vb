@@ -4,10 +4,8 @@ Public Class HelpTests
 
     <Fact>
     Public Sub HelpHidesTheMainWindowAndLeavingItShowsItAgainWithItsOS()
-        OnUiThread(
-            Sub()
-                Dim main As Form1 = Forms.Form1
-                main.Show()
+        WithMainWindow(
+            Sub(main)
                 main.Win7RadBtn.Checked = True
                 main.HelpToolStripMenuItem.PerformClick()
                 Assert.True(Forms.Help.Visible)

@@ -13,10 +13,8 @@ Public Class NetworkTests
     ''' </summary>
     Private Shared Function Press(ByVal os As Func(Of Form1, RadioButton), ByVal button As Func(Of Form1, Button), ByVal box As Func(Of Form1, TextBox), ByVal expectedCalls As Integer) As (Calls As String(), Titles As List(Of String))
         Dim result As (Calls As String(), Titles As List(Of String)) = Nothing
-        OnUiThread(
-            Sub()
-                Dim main As Form1 = Forms.Form1
-                main.Show()
+        WithMainWindow(
+            Sub(main)
                 os(main).Checked = True
                 main.LocalIPtb.Text = "10.1.2.3"
                 main.WirelessIPtb.Text = "10.4.5.6"
@@ -64,10 +62,8 @@ Public Class NetworkTests
 
     <Fact>
     Public Sub ToggleAdaptersOnWindows7ThroughNetsh()
-        OnUiThread(
-            Sub()
-                Dim main As Form1 = Forms.Form1
-                main.Show()
+        WithMainWindow(
+            Sub(main)
                 main.Win7RadBtn.Checked = True
                 For Each adapter In Adapters(main)
                     Assert.Equal({"netsh interface set interface name= " & adapter.Name & " admin=ENABLED"}, CallsOf(1, AddressOf adapter.Button.PerformClick))
@@ -82,10 +78,8 @@ Public Class NetworkTests
 
     <Fact>
     Public Sub ToggleAdaptersOnWindowsXPThroughTheShell()
-        OnUiThread(
-            Sub()
-                Dim main As Form1 = Forms.Form1
-                main.Show()
+        WithMainWindow(
+            Sub(main)
                 main.WinXPRadBtn.Checked = True
                 For Each adapter In Adapters(main)
                     adapter.Button.PerformClick()
@@ -108,10 +102,8 @@ Public Class NetworkTests
 
     <Fact>
     Public Sub EveryNetworkButtonRefusesUntilAnOSIsChosen()
-        OnUiThread(
-            Sub()
-                Dim main As Form1 = Forms.Form1
-                main.Show()
+        WithMainWindow(
+            Sub(main)
                 main.LocalIPtb.Text = "10.1.2.3"
                 main.WirelessIPtb.Text = "10.4.5.6"
                 For Each button As Button In {main.LocalGoBtn, main.WireGoBtn, main.localdhcpbtn, main.wiredhcpbtn, main.LocalOnOffBtn, main.WireOnOffBtn}
@@ -126,10 +118,8 @@ Public Class NetworkTests
 
     <Fact>
     Public Sub StaticIPRefusesAnAddressThatDoesNotParse()
-        OnUiThread(
-            Sub()
-                Dim main As Form1 = Forms.Form1
-                main.Show()
+        WithMainWindow(
+            Sub(main)
                 main.Win7RadBtn.Checked = True
                 For Each entry In {New With {.Box = main.LocalIPtb, .Button = main.LocalGoBtn}, New With {.Box = main.WirelessIPtb, .Button = main.WireGoBtn}}
                     entry.Box.Text = "10.1.2.300"

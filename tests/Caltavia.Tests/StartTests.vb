@@ -26,20 +26,16 @@ Public Class StartTests
 
     <Fact>
     Public Sub WelcomeShowsUserAddressAndOS()
-        OnUiThread(
-            Sub()
-                Dim main As Form1 = Forms.Form1
-                main.Show()
+        WithMainWindow(
+            Sub(main)
                 AssertWelcome(main)
             End Sub)
     End Sub
 
     <Fact>
     Public Sub RefreshIPFillsTheLabelsAgain()
-        OnUiThread(
-            Sub()
-                Dim main As Form1 = Forms.Form1
-                main.Show()
+        WithMainWindow(
+            Sub(main)
                 main.NameLabel.Text = ""
                 main.IPLabel.Text = ""
                 main.Label4.Text = ""

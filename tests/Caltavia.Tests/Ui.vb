@@ -42,6 +42,17 @@ Module Ui
     End Sub
 
     ''' <summary>
+    ''' Runs a test's steps on a new UI thread with the main window shown.
+    ''' </summary>
+    Sub WithMainWindow(ByVal steps As Action(Of Form1))
+        OnUiThread(
+            Sub()
+                Forms.Form1.Show()
+                steps(Forms.Form1)
+            End Sub)
+    End Sub
+
+    ''' <summary>
     ''' Does the step and returns the titles of the message boxes it showed, closing each one.
     ''' </summary>
     Function MessageTitles(ByVal [step] As Action) As List(Of String)

@@ -239,7 +239,7 @@ Public Class Form1
 
         If OS = "XPPro" Then
             Dim iosuffix As String = " 255.255.255.0  192.168.0.1 1"
-            Dim ooString As String = "netsh interface ip set address local static "
+            Dim ooString As String = "netsh interface ip set address ""Local Area Connection"" static "
             Dim noString As String = ooString & localIP & iosuffix
             noString = noString
             Shell(noString, vbHide)
@@ -290,7 +290,7 @@ Public Class Form1
 
         If OS = "XPPro" Then
             Dim iosuffix As String = " 255.255.255.0  192.168.0.1 1"
-            Dim ooString As String = "netsh interface ip set address Wireless static "
+            Dim ooString As String = "netsh interface ip set address ""Wireless Network Connection"" static "
             Dim noString As String = ooString & WirelessIP & iosuffix
             noString = noString
             Shell(noString, vbHide)

@@ -19,8 +19,8 @@ Public Class Form1
     ''' </summary>
     Dim h As System.Net.IPHostEntry = Dns.GetHostByName(Dns.GetHostName)
     Dim localIP, WirelessIP, OS As String
-    Dim ln As Integer = 1
-    Dim wn As Integer = 1
+    Dim ln As Integer = 2
+    Dim wn As Integer = 2
 
     Dim picchosen2 As String = "My.Resources."
 
@@ -64,8 +64,8 @@ Public Class Form1
             MsgBox("Please select either Windows XP Home, Windows XP Pro or Windows 7", MsgBoxStyle.Critical, "You must select an OS")
         Else
             ' wn flips between 1 and 2 on every press, before the OS branches, and is never read
-            ' back from the adapter. Starting at 1, the first press gives 2, which on Windows 7
-            ' runs the ENABLED command.
+            ' back from the adapter. Starting at 2, the first press gives 1, which on Windows 7
+            ' runs the DISABLED command for the adapter that is on when the program starts.
             If wn = 1 Then
 
                 wn = 2

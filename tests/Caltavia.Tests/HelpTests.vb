@@ -18,7 +18,7 @@ Public Class HelpTests
                 Forms.Help.Close()
                 Assert.True(main.Visible)
                 Assert.True(main.Win7RadBtn.Checked)
-                Assert.Equal({"netsh interface set interface name= Local Area Connection admin=ENABLED"}, CallsOf(1, AddressOf main.LocalOnOffBtn.PerformClick))
+                Assert.Equal({"netsh interface set interface name= Local Area Connection admin=DISABLED"}, CallsOf(1, AddressOf main.LocalOnOffBtn.PerformClick))
             End Sub)
     End Sub
 End Class

@@ -74,12 +74,12 @@ Public Class NetworkTests
             Sub(main)
                 main.Win7RadBtn.Checked = True
                 For Each adapter In Adapters(main)
-                    Assert.Equal({"netsh interface set interface name= " & adapter.Name & " admin=ENABLED"}, CallsOf(1, AddressOf adapter.Button.PerformClick))
-                    Assert.Equal(adapter.Label & " Enabled", adapter.Button.Text)
-                    Assert.Equal(Color.LightGreen, adapter.Button.BackColor)
                     Assert.Equal({"netsh interface set interface name= " & adapter.Name & " admin=DISABLED"}, CallsOf(1, AddressOf adapter.Button.PerformClick))
                     Assert.Equal(adapter.Label & " Disabled", adapter.Button.Text)
                     Assert.Equal(Color.Red, adapter.Button.BackColor)
+                    Assert.Equal({"netsh interface set interface name= " & adapter.Name & " admin=ENABLED"}, CallsOf(1, AddressOf adapter.Button.PerformClick))
+                    Assert.Equal(adapter.Label & " Enabled", adapter.Button.Text)
+                    Assert.Equal(Color.LightGreen, adapter.Button.BackColor)
                 Next
             End Sub)
     End Sub

@@ -215,12 +215,12 @@ Public Class Form1
 
             Dim oString As String = "netsh interface ip set address ""Local Area Connection"" static "
             Dim newString As String = oString & localIP & ipsuffix
-            ' Shell returns without waiting for the process. So netsh, the release, the renew and
-            ' arp -d all start almost at once and may finish in any order.
+            ' Shell returns without waiting for netsh, the renew and arp -d, which may finish in any
+            ' order. It waits for the release, so the renew starts only after it.
             Shell(newString, vbHide)
             ' With no adapter named, ipconfig /release and /renew act on every adapter, not only
             ' the one just changed.
-            Shell(c & "\system32\ipconfig.exe /release", , False)
+            Shell(c & "\system32\ipconfig.exe /release", , True)
             Shell(c & "\system32\ipconfig.exe /renew ", , False)
             Shell(c & "\system32\arp -d", , False)
         End If
@@ -232,7 +232,7 @@ Public Class Form1
             Dim nsecondString As String = osecondString & localIP & ipsuffix
             Shell(nfirstString, vbHide)
             Shell(nsecondString, vbHide)
-            Shell(c & "\system32\ipconfig.exe /release", , False)
+            Shell(c & "\system32\ipconfig.exe /release", , True)
             Shell(c & "\system32\ipconfig.exe /renew ", , False)
             Shell(c & "\system32\arp -d", , False)
         End If
@@ -268,7 +268,7 @@ Public Class Form1
             Dim oString As String = "netsh interface ip set address ""Wireless Network Connection"" static "
             Dim newString As String = oString & WirelessIP & ipsuffix
             Shell(newString, vbHide)
-            Shell(c & "\system32\ipconfig.exe /release", , False)
+            Shell(c & "\system32\ipconfig.exe /release", , True)
             Shell(c & "\system32\ipconfig.exe /renew ", , False)
             Shell(c & "\system32\arp -d", , False)
         End If
@@ -280,7 +280,7 @@ Public Class Form1
             Dim nsecondString As String = osecondString & WirelessIP & ipsuffix
             Shell(nfirstString, vbHide)
             Shell(nsecondString, vbHide)
-            Shell(c & "\system32\ipconfig.exe /release", , False)
+            Shell(c & "\system32\ipconfig.exe /release", , True)
             Shell(c & "\system32\ipconfig.exe /renew ", , False)
             Shell(c & "\system32\arp -d", , False)
         End If
@@ -312,7 +312,7 @@ Public Class Form1
             Dim command As String
             command = "netsh interface ip set address name=""Local Area Connection"" source=dhcp"
             Shell(command, vbHide)
-            Shell(c & "\system32\ipconfig.exe /release", , False)
+            Shell(c & "\system32\ipconfig.exe /release", , True)
             Shell(c & "\system32\ipconfig.exe /renew ", , False)
             Shell(c & "\system32\arp -d", , False)
         End If
@@ -324,7 +324,7 @@ Public Class Form1
             command2 = "netsh interface ipv6 set address name=""Local Area Connection"" source=dhcp"
             Shell(command2, vbHide)
             Shell(command, vbHide)
-            Shell(c & "\system32\ipconfig.exe /release", , False)
+            Shell(c & "\system32\ipconfig.exe /release", , True)
             Shell(c & "\system32\ipconfig.exe /renew ", , False)
             Shell(c & "\system32\arp -d", , False)
         End If
@@ -333,7 +333,7 @@ Public Class Form1
             Dim command As String
             command = "netsh interface ip set address name=""Local Area Connection"" source=dhcp"
             Shell(command, vbHide)
-            Shell(c & "\system32\ipconfig.exe /release", , False)
+            Shell(c & "\system32\ipconfig.exe /release", , True)
             Shell(c & "\system32\ipconfig.exe /renew ", , False)
             Shell(c & "\system32\arp -d", , False)
         End If
@@ -353,7 +353,7 @@ Public Class Form1
             Dim command As String
             command = "netsh interface ip set address name=""Wireless Network Connection"" source=dhcp"
             Shell(command, vbHide)
-            Shell(c & "\system32\ipconfig.exe /release", , False)
+            Shell(c & "\system32\ipconfig.exe /release", , True)
             Shell(c & "\system32\ipconfig.exe /renew ", , False)
             Shell(c & "\system32\arp -d", , False)
         End If
@@ -365,7 +365,7 @@ Public Class Form1
             command2 = "netsh interface ipv6 set address name=""Wireless Network Connection"" source=dhcp"
             Shell(command2, vbHide)
             Shell(command, vbHide)
-            Shell(c & "\system32\ipconfig.exe /release", , False)
+            Shell(c & "\system32\ipconfig.exe /release", , True)
             Shell(c & "\system32\ipconfig.exe /renew ", , False)
             Shell(c & "\system32\arp -d", , False)
         End If
@@ -374,7 +374,7 @@ Public Class Form1
             Dim command As String
             command = "netsh interface ip set address name=""Wireless Network Connection"" source=dhcp"
             Shell(command, vbHide)
-            Shell(c & "\system32\ipconfig.exe /release", , False)
+            Shell(c & "\system32\ipconfig.exe /release", , True)
             Shell(c & "\system32\ipconfig.exe /renew ", , False)
             Shell(c & "\system32\arp -d", , False)
         End If

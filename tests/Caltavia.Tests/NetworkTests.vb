@@ -31,6 +31,7 @@ Public Class NetworkTests
             "netsh interface ipv4 set address Local Area Connection static 10.1.2.3" & Suffix,
             "netsh interface ipv6 set address Local Area Connection static 10.1.2.3" & Suffix}), pressed.Calls)
         Assert.Equal({"Caltavia"}, pressed.Titles)
+        Assert.True(CallsInOrder("ipconfig.exe /release", "ipconfig.exe /renew"))
     End Sub
 
     <Fact>

@@ -90,6 +90,14 @@ Module Ui
         Return calls
     End Function
 
+    ''' <summary>
+    ''' Whether the last step's stand-ins logged the first call before the second.
+    ''' </summary>
+    Function CallsInOrder(ByVal first As String, ByVal second As String) As Boolean
+        Dim calls As List(Of String) = ReadCalls().ToList()
+        Return calls.Contains(first) AndAlso calls.IndexOf(first) < calls.IndexOf(second)
+    End Function
+
     Private Function ReadCalls() As String()
         Return If(File.Exists(LogPath), File.ReadAllLines(LogPath), New String() {})
     End Function

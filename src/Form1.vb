@@ -19,8 +19,8 @@ Public Class Form1
     ''' </summary>
     Dim h As System.Net.IPHostEntry = Dns.GetHostByName(Dns.GetHostName)
     Dim localIP, WirelessIP, OS As String
-    Dim ln As Integer = 2
-    Dim wn As Integer = 2
+    Dim wirelessToggle As Integer = 2
+    Dim localToggle As Integer = 2
 
     Dim picchosen2 As String = "My.Resources."
 
@@ -63,28 +63,29 @@ Public Class Form1
         If OS = "" Then
             MsgBox("Please select either Windows XP Home, Windows XP Pro or Windows 7", MsgBoxStyle.Critical, "You must select an OS")
         Else
-            ' wn flips between 1 and 2 on every press, before the OS branches, and is never read
-            ' back from the adapter. Starting at 2, the first press gives 1, which on Windows 7
+            ' localToggle flips between 1 and 2 on every press, before the OS branches, and is never
+            ' read back from the adapter. Starting at 2, the first press gives 1, which on Windows 7
             ' runs the DISABLED command for the adapter that is on when the program starts.
-            If wn = 1 Then
+            If localToggle = 1 Then
 
-                wn = 2
+                localToggle = 2
 
             Else
-                wn = 1
+                localToggle = 1
 
             End If
 
-            ' And binds tighter than Or, so this reads OS = "XP" Or (OS = "XPPro" And wn = 1).
-            ' With "XP" the first branch runs whatever wn holds. Both branches make the same call,
-            ' so for XP the adapter state is decided inside WinXPToggle, not by wn.
-            If OS = "XP" Or OS = "XPPro" And wn = 1 Then
+            ' And binds tighter than Or, so this reads
+            ' OS = "XP" Or (OS = "XPPro" And localToggle = 1). With "XP" the first branch runs whatever
+            ' localToggle holds. Both branches make the same call, so for XP the adapter state is
+            ' decided inside WinXPToggle, not by localToggle.
+            If OS = "XP" Or OS = "XPPro" And localToggle = 1 Then
                 WinXPToggle.ToggleLocalAreaConnection()
-            ElseIf OS = "XP" Or OS = "XPPro" And wn = 2 Then
+            ElseIf OS = "XP" Or OS = "XPPro" And localToggle = 2 Then
                 WinXPToggle.ToggleLocalAreaConnection()
 
             Else
-                If OS = "7" And wn = 1 Then
+                If OS = "7" And localToggle = 1 Then
                     Try
                         Dim command As String = "netsh interface set interface name= ""Local Area Connection"" admin=DISABLED "
                         Shell(command, vbHide)
@@ -100,7 +101,7 @@ Public Class Form1
                     End Try
 
                 End If
-                If OS = "7" And wn = 2 Then
+                If OS = "7" And localToggle = 2 Then
                     Try
                         Dim command As String = "netsh interface set interface name= ""Local Area Connection"" admin=ENABLED"
                         Shell(command, vbHide)
@@ -119,26 +120,26 @@ Public Class Form1
         If OS = "" Then
             MsgBox("Please select either Windows XP Home, Windows XP Pro or Windows 7", MsgBoxStyle.Critical, "You must select an OS")
         Else
-            ' This is the same flip as the local button, held in ln for the wireless adapter. The
-            ' two counters change independently.
-            If ln = 1 Then
+            ' This is the same flip as the local button, held in wirelessToggle for the wireless
+            ' adapter. The two counters change independently.
+            If wirelessToggle = 1 Then
 
-                ln = 2
+                wirelessToggle = 2
 
             Else
-                ln = 1
+                wirelessToggle = 1
 
             End If
-            If OS = "XP" Or OS = "XPPro" And ln = 1 Then
+            If OS = "XP" Or OS = "XPPro" And wirelessToggle = 1 Then
                 WinXPToggle.ToggleWirelessConnection()
-            ElseIf OS = "XP" Or OS = "XPPro" And ln = 2 Then
+            ElseIf OS = "XP" Or OS = "XPPro" And wirelessToggle = 2 Then
                 Try
                     WinXPToggle.ToggleWirelessConnection()
                 Catch ex As Exception
                     MsgBox(ex.ToString)
                 End Try
             Else
-                If OS = "7" And ln = 1 Then
+                If OS = "7" And wirelessToggle = 1 Then
                     Try
                         Dim command As String = "netsh interface set interface name= ""Wireless Network Connection"" admin=DISABLED "
                         Shell(command, vbHide)
@@ -150,7 +151,7 @@ Public Class Form1
                     End Try
 
                 End If
-                If OS = "7" And ln = 2 Then
+                If OS = "7" And wirelessToggle = 2 Then
                     Try
                         Dim command As String = "netsh interface set interface name= ""Wireless Network Connection"" admin=ENABLED"
                         Shell(command, vbHide)

@@ -28,7 +28,7 @@ Public Class Form1
     ''' This is windir from the process environment (on Windows the same value as the machine's),
     ''' used to build the full paths to ipconfig and arp under system32.
     ''' </summary>
-    Dim c As String = System.Environment.GetEnvironmentVariable("windir")
+    Dim windir As String = System.Environment.GetEnvironmentVariable("windir")
 
     Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         startform.Close()
@@ -221,9 +221,9 @@ Public Class Form1
             Shell(newString, vbHide)
             ' With no adapter named, ipconfig /release and /renew act on every adapter, not only
             ' the one just changed.
-            Shell(c & "\system32\ipconfig.exe /release", , True)
-            Shell(c & "\system32\ipconfig.exe /renew ", , False)
-            Shell(c & "\system32\arp -d", , False)
+            Shell(windir & "\system32\ipconfig.exe /release", , True)
+            Shell(windir & "\system32\ipconfig.exe /renew ", , False)
+            Shell(windir & "\system32\arp -d", , False)
         End If
 
         If OS = "7" Then
@@ -233,9 +233,9 @@ Public Class Form1
             Dim nsecondString As String = osecondString & localIP & ipsuffix
             Shell(nfirstString, vbHide)
             Shell(nsecondString, vbHide)
-            Shell(c & "\system32\ipconfig.exe /release", , True)
-            Shell(c & "\system32\ipconfig.exe /renew ", , False)
-            Shell(c & "\system32\arp -d", , False)
+            Shell(windir & "\system32\ipconfig.exe /release", , True)
+            Shell(windir & "\system32\ipconfig.exe /renew ", , False)
+            Shell(windir & "\system32\arp -d", , False)
         End If
 
         If OS = "XPPro" Then
@@ -269,9 +269,9 @@ Public Class Form1
             Dim oString As String = "netsh interface ip set address ""Wireless Network Connection"" static "
             Dim newString As String = oString & WirelessIP & ipsuffix
             Shell(newString, vbHide)
-            Shell(c & "\system32\ipconfig.exe /release", , True)
-            Shell(c & "\system32\ipconfig.exe /renew ", , False)
-            Shell(c & "\system32\arp -d", , False)
+            Shell(windir & "\system32\ipconfig.exe /release", , True)
+            Shell(windir & "\system32\ipconfig.exe /renew ", , False)
+            Shell(windir & "\system32\arp -d", , False)
         End If
 
         If OS = "7" Then
@@ -281,9 +281,9 @@ Public Class Form1
             Dim nsecondString As String = osecondString & WirelessIP & ipsuffix
             Shell(nfirstString, vbHide)
             Shell(nsecondString, vbHide)
-            Shell(c & "\system32\ipconfig.exe /release", , True)
-            Shell(c & "\system32\ipconfig.exe /renew ", , False)
-            Shell(c & "\system32\arp -d", , False)
+            Shell(windir & "\system32\ipconfig.exe /release", , True)
+            Shell(windir & "\system32\ipconfig.exe /renew ", , False)
+            Shell(windir & "\system32\arp -d", , False)
         End If
 
 
@@ -313,9 +313,9 @@ Public Class Form1
             Dim command As String
             command = "netsh interface ip set address name=""Local Area Connection"" source=dhcp"
             Shell(command, vbHide)
-            Shell(c & "\system32\ipconfig.exe /release", , True)
-            Shell(c & "\system32\ipconfig.exe /renew ", , False)
-            Shell(c & "\system32\arp -d", , False)
+            Shell(windir & "\system32\ipconfig.exe /release", , True)
+            Shell(windir & "\system32\ipconfig.exe /renew ", , False)
+            Shell(windir & "\system32\arp -d", , False)
         End If
 
         If OS = "7" Then
@@ -325,18 +325,18 @@ Public Class Form1
             command2 = "netsh interface ipv6 set address name=""Local Area Connection"" source=dhcp"
             Shell(command2, vbHide)
             Shell(command, vbHide)
-            Shell(c & "\system32\ipconfig.exe /release", , True)
-            Shell(c & "\system32\ipconfig.exe /renew ", , False)
-            Shell(c & "\system32\arp -d", , False)
+            Shell(windir & "\system32\ipconfig.exe /release", , True)
+            Shell(windir & "\system32\ipconfig.exe /renew ", , False)
+            Shell(windir & "\system32\arp -d", , False)
         End If
 
         If OS = "XPPro" Then
             Dim command As String
             command = "netsh interface ip set address name=""Local Area Connection"" source=dhcp"
             Shell(command, vbHide)
-            Shell(c & "\system32\ipconfig.exe /release", , True)
-            Shell(c & "\system32\ipconfig.exe /renew ", , False)
-            Shell(c & "\system32\arp -d", , False)
+            Shell(windir & "\system32\ipconfig.exe /release", , True)
+            Shell(windir & "\system32\ipconfig.exe /renew ", , False)
+            Shell(windir & "\system32\arp -d", , False)
         End If
 
         MsgBox("Press Refresh to check for IP address change")
@@ -354,9 +354,9 @@ Public Class Form1
             Dim command As String
             command = "netsh interface ip set address name=""Wireless Network Connection"" source=dhcp"
             Shell(command, vbHide)
-            Shell(c & "\system32\ipconfig.exe /release", , True)
-            Shell(c & "\system32\ipconfig.exe /renew ", , False)
-            Shell(c & "\system32\arp -d", , False)
+            Shell(windir & "\system32\ipconfig.exe /release", , True)
+            Shell(windir & "\system32\ipconfig.exe /renew ", , False)
+            Shell(windir & "\system32\arp -d", , False)
         End If
 
         If OS = "7" Then
@@ -366,18 +366,18 @@ Public Class Form1
             command2 = "netsh interface ipv6 set address name=""Wireless Network Connection"" source=dhcp"
             Shell(command2, vbHide)
             Shell(command, vbHide)
-            Shell(c & "\system32\ipconfig.exe /release", , True)
-            Shell(c & "\system32\ipconfig.exe /renew ", , False)
-            Shell(c & "\system32\arp -d", , False)
+            Shell(windir & "\system32\ipconfig.exe /release", , True)
+            Shell(windir & "\system32\ipconfig.exe /renew ", , False)
+            Shell(windir & "\system32\arp -d", , False)
         End If
 
         If OS = "XPPro" Then
             Dim command As String
             command = "netsh interface ip set address name=""Wireless Network Connection"" source=dhcp"
             Shell(command, vbHide)
-            Shell(c & "\system32\ipconfig.exe /release", , True)
-            Shell(c & "\system32\ipconfig.exe /renew ", , False)
-            Shell(c & "\system32\arp -d", , False)
+            Shell(windir & "\system32\ipconfig.exe /release", , True)
+            Shell(windir & "\system32\ipconfig.exe /renew ", , False)
+            Shell(windir & "\system32\arp -d", , False)
         End If
 
         WirelessIPtb.Text = ""

@@ -43,7 +43,7 @@ Partial Class Form1
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip()
         Me.HelpToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.PictureBox1 = New System.Windows.Forms.PictureBox()
-        Me.RadioButton1 = New System.Windows.Forms.RadioButton()
+        Me.WinXPProRadBtn = New System.Windows.Forms.RadioButton()
         Me.DonateButton = New System.Windows.Forms.Button()
         Me.MenuStrip1.SuspendLayout()
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -240,17 +240,17 @@ Partial Class Form1
         Me.PictureBox1.TabIndex = 21
         Me.PictureBox1.TabStop = False
         '
-        'RadioButton1
+        'WinXPProRadBtn
         '
-        Me.RadioButton1.AutoSize = True
-        Me.RadioButton1.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.RadioButton1.Location = New System.Drawing.Point(184, 128)
-        Me.RadioButton1.Name = "RadioButton1"
-        Me.RadioButton1.Size = New System.Drawing.Size(125, 20)
-        Me.RadioButton1.TabIndex = 30
-        Me.RadioButton1.TabStop = True
-        Me.RadioButton1.Text = "Windows XP Pro"
-        Me.RadioButton1.UseVisualStyleBackColor = True
+        Me.WinXPProRadBtn.AutoSize = True
+        Me.WinXPProRadBtn.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.WinXPProRadBtn.Location = New System.Drawing.Point(184, 128)
+        Me.WinXPProRadBtn.Name = "WinXPProRadBtn"
+        Me.WinXPProRadBtn.Size = New System.Drawing.Size(125, 20)
+        Me.WinXPProRadBtn.TabIndex = 30
+        Me.WinXPProRadBtn.TabStop = True
+        Me.WinXPProRadBtn.Text = "Windows XP Pro"
+        Me.WinXPProRadBtn.UseVisualStyleBackColor = True
         '
         'DonateButton
         '
@@ -268,7 +268,7 @@ Partial Class Form1
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(449, 416)
         Me.Controls.Add(Me.DonateButton)
-        Me.Controls.Add(Me.RadioButton1)
+        Me.Controls.Add(Me.WinXPProRadBtn)
         Me.Controls.Add(Me.wiredhcpbtn)
         Me.Controls.Add(Me.localdhcpbtn)
         Me.Controls.Add(Me.Button1)
@@ -319,7 +319,7 @@ Partial Class Form1
     Friend WithEvents wiredhcpbtn As System.Windows.Forms.Button
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
     Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents RadioButton1 As System.Windows.Forms.RadioButton
+    Friend WithEvents WinXPProRadBtn As System.Windows.Forms.RadioButton
     Friend WithEvents DonateButton As System.Windows.Forms.Button
 
 End Class

@@ -57,7 +57,7 @@ Public Class Form1
         Label4.Text = "You are running " & My.Computer.Info.OSFullName
 
     End Sub
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LocalOnOffBtn.Click
+    Private Sub LocalOnOffBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LocalOnOffBtn.Click
         ' OS starts as Nothing, and VB's = treats Nothing as equal to "", so this also catches the
         ' case where no radio button was ever checked.
         If OS = "" Then
@@ -116,7 +116,7 @@ Public Class Form1
         End If
 
     End Sub
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WireOnOffBtn.Click
+    Private Sub WireOnOffBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WireOnOffBtn.Click
         If OS = "" Then
             MsgBox("Please select either Windows XP Home, Windows XP Pro or Windows 7", MsgBoxStyle.Critical, "You must select an OS")
         Else
@@ -180,19 +180,19 @@ Public Class Form1
     ''' CheckedChanged also fires when a button is unchecked, and this handler sets OS without
     ''' reading Checked.
     ''' </summary>
-    Private Sub RadioButton1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WinXPRadBtn.CheckedChanged
+    Private Sub WinXPRadBtn_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WinXPRadBtn.CheckedChanged
         OS = "XP"
     End Sub
 
-    Private Sub RadioButton2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Win7RadBtn.CheckedChanged
+    Private Sub Win7RadBtn_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Win7RadBtn.CheckedChanged
         OS = "7"
     End Sub
 
-    Private Sub RadioButton1_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton1.CheckedChanged
+    Private Sub WinXPProRadBtn_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WinXPProRadBtn.CheckedChanged
         OS = "XPPro"
     End Sub
 
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         refreship()
     End Sub
 
@@ -383,7 +383,7 @@ Public Class Form1
         WirelessIPtb.Text = ""
         WirelessIP = ""
     End Sub
-    Private Sub HelpToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpToolStripMenuItem.Click
+    Private Sub HelpToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpToolStripMenuItem.Click
         ' Hide, not Close, so FormClosing does not run, startform stays open, and this form keeps
         ' its OS choice and toggle counters while Help is shown.
         Me.Hide()

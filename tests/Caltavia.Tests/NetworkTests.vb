@@ -44,16 +44,16 @@ Public Class NetworkTests
     <Fact>
     Public Sub SetStaticIPOnWindowsXPProNamesTheConnections()
         Assert.Equal({"netsh interface ip set address Local Area Connection static 10.1.2.3" & Suffix},
-            Press(Function(f) f.RadioButton1, Function(f) f.LocalGoBtn, Function(f) f.LocalIPtb, 1).Calls)
+            Press(Function(f) f.WinXPProRadBtn, Function(f) f.LocalGoBtn, Function(f) f.LocalIPtb, 1).Calls)
         Assert.Equal({"netsh interface ip set address Wireless Network Connection static 10.4.5.6" & Suffix},
-            Press(Function(f) f.RadioButton1, Function(f) f.WireGoBtn, Function(f) f.WirelessIPtb, 1).Calls)
+            Press(Function(f) f.WinXPProRadBtn, Function(f) f.WireGoBtn, Function(f) f.WirelessIPtb, 1).Calls)
     End Sub
 
     <Fact>
     Public Sub LocalDHCPOnWindowsXPPro()
         Assert.Equal(AddressRenewal.Concat({
             "netsh interface ip set address name=Local Area Connection source=dhcp"}),
-            Press(Function(f) f.RadioButton1, Function(f) f.localdhcpbtn, Function(f) f.LocalIPtb, 4).Calls)
+            Press(Function(f) f.WinXPProRadBtn, Function(f) f.localdhcpbtn, Function(f) f.LocalIPtb, 4).Calls)
     End Sub
 
     <Fact>

@@ -22,8 +22,6 @@ Public Class Form1
     Dim wirelessToggle As Integer = 2
     Dim localToggle As Integer = 2
 
-    Dim picchosen2 As String = "My.Resources."
-
     ''' <summary>
     ''' This is windir from the process environment (on Windows the same value as the machine's),
     ''' used to build the full paths to ipconfig and arp under system32.
@@ -239,10 +237,8 @@ Public Class Form1
         End If
 
         If OS = "XPPro" Then
-            Dim iosuffix As String = " 255.255.255.0  192.168.0.1 1"
             Dim ooString As String = "netsh interface ip set address ""Local Area Connection"" static "
-            Dim noString As String = ooString & localIP & iosuffix
-            noString = noString
+            Dim noString As String = ooString & localIP & ipsuffix
             Shell(noString, vbHide)
         End If
         MsgBox("Press Refresh to check for IP address change")
@@ -290,10 +286,8 @@ Public Class Form1
 
 
         If OS = "XPPro" Then
-            Dim iosuffix As String = " 255.255.255.0  192.168.0.1 1"
             Dim ooString As String = "netsh interface ip set address ""Wireless Network Connection"" static "
-            Dim noString As String = ooString & WirelessIP & iosuffix
-            noString = noString
+            Dim noString As String = ooString & WirelessIP & ipsuffix
             Shell(noString, vbHide)
         End If
 
